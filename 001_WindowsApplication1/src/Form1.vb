@@ -81,8 +81,9 @@ Public Class Form1
                 chsum += CByte("&h" + DataGridView1.Rows(b).Cells(a).Value)
             Next
             If (b = 7) Then
-                ' The second total shown below includes this first block as well.
                 MessageBox.Show("chsum first 8:" + chsum.ToString("X8"))
+                ' The second total starts again, so it sums rows 8-15 alone.
+                chsum = 0
             End If
             If (b = 15) Then
                 MessageBox.Show("chsum second 8:" + chsum.ToString("X8"))
@@ -107,25 +108,25 @@ Public Class Form1
         ' dtd offset
         TreeView1.Nodes.Add("DTD offset:0x" + extblock(2).ToString("X2"))
         ' underscan supported
-        If edid(8)(3) And &H100 Then
+        If edid(8)(3) And &H80 Then
             TreeView1.Nodes.Add("DTV underscan supported")
         Else
             TreeView1.Nodes.Add("DTV underscan unsupported")
         End If
         ' basic audio supported
-        If edid(8)(3) And &H80 Then
+        If edid(8)(3) And &H40 Then
             TreeView1.Nodes.Add("Basic audio supported")
         Else
             TreeView1.Nodes.Add("Basic audio unsupported")
         End If
         ' YCbCr 4:4:4 supported
-        If edid(8)(3) And &H40 Then
+        If edid(8)(3) And &H20 Then
             TreeView1.Nodes.Add("YCbCr 4:4:4 supported")
         Else
             TreeView1.Nodes.Add("YCbCr 4:4:4 unsupported")
         End If
         'YCbCr 4:2:2 supported
-        If edid(8)(3) And &H20 Then
+        If edid(8)(3) And &H10 Then
             TreeView1.Nodes.Add("YCbCr 4:2:2 supported")
         Else
             TreeView1.Nodes.Add("YCbCr 4:2:2 unsupported")
@@ -212,7 +213,7 @@ Public Class Form1
             If counta <> TreeView1.Nodes().Count() Then
                 page = page + length + 1
             End If
-            If page > edid(8)(3) Then
+            If page >= extblock(2) Then
                 Exit Do
             End If
             blockcount = blockcount + 1
@@ -339,7 +340,7 @@ Public Class Form1
     Private Sub AddToAudioBlockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToAudioBlockToolStripMenuItem.Click
         Dim length, samplerate, bitspersample As Byte
         Dim chksum, index, a As Integer
-        If audioformatnumber = 10 Then
+        If audioformatnumber = 30 Then
             MessageBox.Show("you reach the maxim videoformat number here")
             Return
         End If
