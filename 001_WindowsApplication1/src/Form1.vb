@@ -246,7 +246,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        Dim a As Integer
+        Dim chksum, index, a As Integer
         MessageBox.Show(TreeView1.SelectedNode.Index.ToString)
         If videoformatnumber = 1 Then
             MessageBox.Show("you must have at least one videoformat here")
@@ -262,6 +262,14 @@ Public Class Form1
         Next
         ' Byte 2 is the DTD offset and must follow the one-byte shrink of the data blocks.
         extblock(2) = extblock(2) - 1
+        chksum = 0
+        For index = 0 To 127
+            chksum = chksum + extblock(index)
+            DataGridView1.Rows(index \ 16 + 8).Cells(index Mod 16).Value = extblock(index).ToString("X2")
+        Next
+        chksum = 0 - (chksum - extblock(127))
+        extblock(127) = (chksum And &HFF)
+        DataGridView1.Rows(15).Cells(15).Value = extblock(127).ToString("X2")
         ' The tree is rebuilt from extblock so that node indexes match the new bytes.
         Button4_Click(sender, e)
 
@@ -312,7 +320,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Dim a As Integer
+        Dim chksum, index, a As Integer
         MessageBox.Show(TreeView1.SelectedNode.Index.ToString)
         ' Audio lengths count bytes, and each descriptor is 3 bytes, so 3 means one descriptor is
         ' left.
@@ -326,6 +334,14 @@ Public Class Form1
             extblock(a) = extblock(a + 3)
         Next
         extblock(2) = extblock(2) - 3
+        chksum = 0
+        For index = 0 To 127
+            chksum = chksum + extblock(index)
+            DataGridView1.Rows(index \ 16 + 8).Cells(index Mod 16).Value = extblock(index).ToString("X2")
+        Next
+        chksum = 0 - (chksum - extblock(127))
+        extblock(127) = (chksum And &HFF)
+        DataGridView1.Rows(15).Cells(15).Value = extblock(127).ToString("X2")
         Button4_Click(sender, e)
 
     End Sub
