@@ -246,7 +246,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        Dim chksum, index, a As Integer
+        Dim a As Integer
         MessageBox.Show(TreeView1.SelectedNode.Index.ToString)
         If videoformatnumber = 1 Then
             MessageBox.Show("you must have at least one videoformat here")
@@ -262,6 +262,18 @@ Public Class Form1
         Next
         ' Byte 2 is the DTD offset and must follow the one-byte shrink of the data blocks.
         extblock(2) = extblock(2) - 1
+        RefreshExtension()
+        ' The tree is rebuilt from extblock so that node indexes match the new bytes.
+        Button4_Click(sender, e)
+
+    End Sub
+
+    ''' <summary>
+    ''' This brings rows 8-15 of the grid and the checksum in byte 127 up to date with extblock
+    ''' after a delete, the way the add handlers do.
+    ''' </summary>
+    Private Sub RefreshExtension()
+        Dim chksum, index As Integer
         chksum = 0
         For index = 0 To 127
             chksum = chksum + extblock(index)
@@ -270,9 +282,6 @@ Public Class Form1
         chksum = 0 - (chksum - extblock(127))
         extblock(127) = (chksum And &HFF)
         DataGridView1.Rows(15).Cells(15).Value = extblock(127).ToString("X2")
-        ' The tree is rebuilt from extblock so that node indexes match the new bytes.
-        Button4_Click(sender, e)
-
     End Sub
 
     Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
@@ -320,7 +329,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Dim chksum, index, a As Integer
+        Dim a As Integer
         MessageBox.Show(TreeView1.SelectedNode.Index.ToString)
         ' Audio lengths count bytes, and each descriptor is 3 bytes, so 3 means one descriptor is
         ' left.
@@ -334,14 +343,7 @@ Public Class Form1
             extblock(a) = extblock(a + 3)
         Next
         extblock(2) = extblock(2) - 3
-        chksum = 0
-        For index = 0 To 127
-            chksum = chksum + extblock(index)
-            DataGridView1.Rows(index \ 16 + 8).Cells(index Mod 16).Value = extblock(index).ToString("X2")
-        Next
-        chksum = 0 - (chksum - extblock(127))
-        extblock(127) = (chksum And &HFF)
-        DataGridView1.Rows(15).Cells(15).Value = extblock(127).ToString("X2")
+        RefreshExtension()
         Button4_Click(sender, e)
 
     End Sub
