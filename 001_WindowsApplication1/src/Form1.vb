@@ -38,9 +38,10 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox1.Text = OpenFileDialog1.FileName
+        Else
+            Return
         End If
 
-        ' If the dialog is cancelled, the path already in TextBox1 is opened.
         Dim fs As IO.FileStream = IO.File.Open(TextBox1.Text, IO.FileMode.Open)
 
         For b = 0 To 15
@@ -66,6 +67,8 @@ Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox2.Text = SaveFileDialog1.FileName
+        Else
+            Return
         End If
 
         ' OpenOrCreate does not truncate, so bytes past 256 in an existing longer file stay in
@@ -73,23 +76,26 @@ Public Class Form1
         Dim fs As IO.FileStream = IO.File.Open(TextBox2.Text, IO.FileMode.OpenOrCreate)
         Dim chsum As Integer = 0
 
-        'save data to file
-        For b = 0 To 15
-            For a = 0 To 15
-                ' The cells hold hex text, and the "&h" prefix makes CByte read it as hex.
-                fs.WriteByte(CByte("&h" + DataGridView1.Rows(b).Cells(a).Value))
-                chsum += CByte("&h" + DataGridView1.Rows(b).Cells(a).Value)
+        Try
+            'save data to file
+            For b = 0 To 15
+                For a = 0 To 15
+                    ' The cells hold hex text, and the "&h" prefix makes CByte read it as hex.
+                    fs.WriteByte(CByte("&h" + DataGridView1.Rows(b).Cells(a).Value))
+                    chsum += CByte("&h" + DataGridView1.Rows(b).Cells(a).Value)
+                Next
+                If (b = 7) Then
+                    MessageBox.Show("chsum first 8:" + chsum.ToString("X8"))
+                    ' The second total starts again, so it sums rows 8-15 alone.
+                    chsum = 0
+                End If
+                If (b = 15) Then
+                    MessageBox.Show("chsum second 8:" + chsum.ToString("X8"))
+                End If
             Next
-            If (b = 7) Then
-                MessageBox.Show("chsum first 8:" + chsum.ToString("X8"))
-                ' The second total starts again, so it sums rows 8-15 alone.
-                chsum = 0
-            End If
-            If (b = 15) Then
-                MessageBox.Show("chsum second 8:" + chsum.ToString("X8"))
-            End If
-        Next
-        fs.Close()
+        Finally
+            fs.Close()
+        End Try
 
     End Sub
 
@@ -164,8 +170,9 @@ Public Class Form1
                 TreeView1.Nodes.Add("video block size:" + length.ToString)
                 TreeView1.Nodes(counta).ContextMenuStrip = ContextMenuStrip1
                 For j = 1 To length
-                    ' Bit 7 marks a native format, so it is masked off before the table lookup.
-                    TreeView1.Nodes(counta).Nodes.Add(extblock(page + j).ToString("X2") + " - " + videoformats(extblock(page + j) And &H7F))
+                    ' Bit 7 marks a native format, so it is masked off before the table lookup; a
+                    ' code past the table shows as entry 0, the unknown format.
+                    TreeView1.Nodes(counta).Nodes.Add(extblock(page + j).ToString("X2") + " - " + videoformats(If((extblock(page + j) And &H7F) < videoformats.Length, extblock(page + j) And &H7F, 0)))
                 Next
             End If
             'vendor specific data block
@@ -299,6 +306,9 @@ Public Class Form1
             MessageBox.Show("you reach the maxim videoformat number here")
             Return
         End If
+        If ListBox1.SelectedIndex < 0 Then
+            Return
+        End If
         ' The header is rewritten before the shift, so the shift copies it to videopoint+1. That
         ' copy is then replaced by the new code.
         extblock(videopoint) = (extblock(videopoint) >> 5 << 5) + videoformatnumber + 1
@@ -360,6 +370,9 @@ Public Class Form1
         Dim chksum, index, a As Integer
         If audioformatnumber = 30 Then
             MessageBox.Show("you reach the maxim videoformat number here")
+            Return
+        End If
+        If ListBox2.SelectedIndex < 0 Then
             Return
         End If
         extblock(audiopoint) = (extblock(audiopoint) >> 5 << 5) + audioformatnumber + 3

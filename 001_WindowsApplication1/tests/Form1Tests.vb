@@ -65,6 +65,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub CancelledDialogsNeitherOpenNorWrite()
+        Click(Editor.Button2, cancel:=True)
+        Load(Edid(&H70, Video, Audio))
+        Save()
+        File.WriteAllBytes(Saved, {1})
+        Click(Editor.Button3, cancel:=True)
+        Assert.Equal({CByte(1)}, File.ReadAllBytes(Saved))
+    End Sub
+
+    <Fact>
     Sub Button4ListsTheHeaderAndEachDataBlock()
         Dim nodes = Parse(Edid(&H70, Video, Audio, Speaker, Vendor))
         Assert.Equal({"EIA/CEA-861 information", "Revision number:3", "DTD offset:0x16", "DTV underscan unsupported", "Basic audio supported", "YCbCr 4:4:4 supported", "YCbCr 4:2:2 supported", "Native format:0",
@@ -75,15 +85,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Button4StopsAtTheDtdOffset()
-        Dim nodes = Parse(Edid(&HA2, Video, Audio, Vendor))
+    Sub Button4StopsAtTheDtdOffsetAndShowsUnlistedCodesAsUnknown()
+        Dim nodes = Parse(Edid(&HA2, {&H43, &H90, &H5F, &H3}, Audio, Vendor))
         Assert.Equal({"EIA/CEA-861 information", "Revision number:3", "DTD offset:0x12", "DTV underscan supported", "Basic audio unsupported", "YCbCr 4:4:4 supported", "YCbCr 4:2:2 unsupported", "Native format:2",
                       "video block size:3", "Audio block size:3", "vendor block size:5 eee registration id:030C00"}, Lines(nodes))
+        Assert.Equal({"90 - 1920x1080p at 60Hz 16:9", "5F -  Unknown video format  ", "03 -  720x480p  at 60Hz 16:9"}, Lines(nodes(8).Nodes))
     End Sub
 
     <Fact>
     Sub AddToEdidPutsTheCodeAfterTheVideoHeader()
-        Parse(Edid(&H70, Video, Audio, Speaker, Vendor))
+        Dim data = Edid(&H70, Video, Audio, Speaker, Vendor)
+        Parse(data)
+        Editor.ListBox1.SelectedIndex = -1
+        Click(Editor.AddToEdidToolStripMenuItem)
+        Assert.Equal(data, Grid())
         Editor.ListBox1.SelectedIndex = 5
         Click(Editor.AddToEdidToolStripMenuItem)
         Dim extension = Grid().Skip(128).ToArray()
@@ -130,7 +145,11 @@ Public Class Form1Tests
 
     <Fact>
     Sub AddToAudioBlockPutsTheDescriptorAfterTheAudioHeader()
-        Parse(Edid(&H70, Video, Audio, Speaker, Vendor))
+        Dim data = Edid(&H70, Video, Audio, Speaker, Vendor)
+        Parse(data)
+        Editor.ListBox2.SelectedIndex = -1
+        Click(Editor.AddToAudioBlockToolStripMenuItem)
+        Assert.Equal(data, Grid())
         Editor.ListBox2.SelectedIndex = 2
         Editor.NumericUpDown1.Value = 6
         Editor.CheckBox1.Checked = True

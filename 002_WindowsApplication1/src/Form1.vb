@@ -21,34 +21,43 @@ Public Class Form1
         Dim filestream As IO.FileStream
         If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             TextBox1.Text = OpenFileDialog1.FileName
+        Else
+            Return
         End If
-        ' On cancel this reopens whatever path TextBox1 already holds.
         filestream = IO.File.Open(TextBox1.Text, IO.FileMode.Open)
-        For b As Integer = 0 To 15
-            ReDim edid(b)(15)
-            ' A short file leaves the rest of this row zero, because ReDim gives a fresh zeroed
-            ' array and Read may return fewer than 16 bytes.
-            filestream.Read(edid(b), 0, 16)
-            For a = 0 To 15
-                ' Needs the 16×16 grid from Button1 first, or Rows(b) throws.
-                DataGridView1.Rows(b).Cells(a).Value = edid(b)(a).ToString("X2")
+        Try
+            For b As Integer = 0 To 15
+                ReDim edid(b)(15)
+                ' A short file leaves the rest of this row zero, because ReDim gives a fresh zeroed
+                ' array and Read may return fewer than 16 bytes.
+                filestream.Read(edid(b), 0, 16)
+                For a = 0 To 15
+                    ' Needs the 16×16 grid from Button1 first, or Rows(b) throws.
+                    DataGridView1.Rows(b).Cells(a).Value = edid(b)(a).ToString("X2")
+                Next
             Next
-        Next
-        filestream.Close()
+        Finally
+            filestream.Close()
+        End Try
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim filestream As IO.FileStream
         If (SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             TextBox2.Text = SaveFileDialog1.FileName
+        Else
+            Return
         End If
         filestream = IO.File.Open(TextBox2.Text, IO.FileMode.Create)
-        For b As Integer = 0 To 15
-            For a = 0 To 15
-                ' Each cell must hold hex text from 00 to FF; larger values throw.
-                filestream.WriteByte(Convert.ToByte(CStr(DataGridView1.Rows(b).Cells(a).Value), 16))
+        Try
+            For b As Integer = 0 To 15
+                For a = 0 To 15
+                    ' Each cell must hold hex text from 00 to FF; larger values throw.
+                    filestream.WriteByte(Convert.ToByte(CStr(DataGridView1.Rows(b).Cells(a).Value), 16))
+                Next
             Next
-        Next
-        filestream.Close()
+        Finally
+            filestream.Close()
+        End Try
     End Sub
 End Class

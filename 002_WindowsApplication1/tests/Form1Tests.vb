@@ -25,4 +25,15 @@ Public Class Form1Tests
         Save()
         Assert.Equal(Data, File.ReadAllBytes(Saved))
     End Sub
+
+    <Fact>
+    Sub CancelledDialogsNeitherOpenNorWrite()
+        Click(Editor.Button1)
+        Click(Editor.Button2, cancel:=True)
+        Load(Data)
+        Save()
+        File.WriteAllBytes(Saved, {1})
+        Click(Editor.Button3, cancel:=True)
+        Assert.Equal({CByte(1)}, File.ReadAllBytes(Saved))
+    End Sub
 End Class
