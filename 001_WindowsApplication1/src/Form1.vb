@@ -248,7 +248,7 @@ Public Class Form1
     Private Sub ContextMenuStrip2_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
     End Sub
 
-    Private Sub SssToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SssToolStripMenuItem.Click
+    Private Sub AddToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToolStripMenuItem.Click
         MessageBox.Show("add was selected")
     End Sub
 
