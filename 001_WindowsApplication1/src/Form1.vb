@@ -102,8 +102,7 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' parse editing data into tree
-        Dim count, counta, page, index, length, blockcount, i, j As Integer
-        Dim speakerposition As String
+        Dim counta, page, index, length, blockcount, i, j As Integer
         TreeView1.Nodes.Clear()
         'cea extension version
         'revision number
@@ -141,8 +140,6 @@ Public Class Form1
         TreeView1.Nodes.Add("Native format:" + (edid(8)(3) And &HF).ToString())
         ' parsing data block
         page = 4
-        counta = 9
-        count = 8
         length = 0
         blockcount = 0
         Do
@@ -184,33 +181,25 @@ Public Class Form1
             If extblock(page) >> 5 = 4 Then
                 length = (extblock(page) And &H1F)
                 TreeView1.Nodes.Add("speaker block size:" + length.ToString)
-                speakerposition = ""
                 If (extblock(page + 1) And &H1) = &H1 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Front L/R ")
                 End If
                 If (extblock(page + 1) And &H2) = &H2 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("LFE ")
                 End If
                 If (extblock(page + 1) And &H4) = &H4 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Rear L/R ")
                 End If
                 If (extblock(page + 1) And &H8) = &H8 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Front Center ")
                 End If
                 If (extblock(page + 1) And &H10) = &H10 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Rear Center ")
                 End If
                 If (extblock(page + 1) And &H20) = &H20 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Front L/R Center ")
                 End If
                 If (extblock(page + 1) And &H40) = &H40 Then
-                    speakerposition = speakerposition + "Front L/R "
                     TreeView1.Nodes(counta).Nodes.Add("Rear L/R Center")
                 End If
 
@@ -292,9 +281,6 @@ Public Class Form1
     End Sub
 
     Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
-        Dim clickp As Point
-        clickp.X = e.X
-        clickp.Y = e.Y
         ListBox1.SelectedIndex = ListBox1.IndexFromPoint(e.X, e.Y)
     End Sub
 
