@@ -102,7 +102,7 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' parse editing data into tree
-        Dim counta, page, index, length, blockcount, i, j As Integer
+        Dim nodeindex, page, index, length, blockcount, i, j As Integer
         TreeView1.Nodes.Clear()
         'cea extension version
         'revision number
@@ -144,19 +144,19 @@ Public Class Form1
         blockcount = 0
         Do
             ' The next node added will sit at this index, so child nodes attach through it.
-            counta = TreeView1.Nodes().Count()
+            nodeindex = TreeView1.Nodes().Count()
             'audioblock disption and contextmenu 
             If extblock(page) >> 5 = 1 Then
                 audiopoint = page
                 length = (extblock(page) And &H1F)
                 audioformatnumber = length
                 TreeView1.Nodes.Add("Audio block size:" + length.ToString)
-                TreeView1.Nodes(counta).ContextMenuStrip = ContextMenuStrip2
+                TreeView1.Nodes(nodeindex).ContextMenuStrip = ContextMenuStrip2
                 For i = 0 To length \ 3 - 1
                     ' Bits 6-3 hold the audio format code, and bits 2-0 hold channels minus one.
                     index = (extblock(page + (i * 3) + 1) And &H78) >> 3
-                    TreeView1.Nodes(counta).Nodes.Add(index.ToString + " - " + audioformats(index) + " " + ((extblock(page + (i * 3) + 1) And &H7) + 1).ToString + " channels " + extblock(page + (i * 3) + 1 + 1).ToString + "sf" + extblock(page + (i * 3) + 2 + 1).ToString + "sbd")
-                    TreeView1.Nodes(counta).Nodes(TreeView1.Nodes(counta).Nodes().Count() - 1).ContextMenuStrip = ContextMenuStrip1
+                    TreeView1.Nodes(nodeindex).Nodes.Add(index.ToString + " - " + audioformats(index) + " " + ((extblock(page + (i * 3) + 1) And &H7) + 1).ToString + " channels " + extblock(page + (i * 3) + 1 + 1).ToString + "sf" + extblock(page + (i * 3) + 2 + 1).ToString + "sbd")
+                    TreeView1.Nodes(nodeindex).Nodes(TreeView1.Nodes(nodeindex).Nodes().Count() - 1).ContextMenuStrip = ContextMenuStrip1
                 Next
             End If
             'videoblock disption and contextmenu 
@@ -165,11 +165,11 @@ Public Class Form1
                 length = (extblock(page) And &H1F)
                 videoformatnumber = length
                 TreeView1.Nodes.Add("video block size:" + length.ToString)
-                TreeView1.Nodes(counta).ContextMenuStrip = ContextMenuStrip1
+                TreeView1.Nodes(nodeindex).ContextMenuStrip = ContextMenuStrip1
                 For j = 1 To length
                     ' Bit 7 marks a native format, so it is masked off before the table lookup; a
                     ' code past the table shows as entry 0, the unknown format.
-                    TreeView1.Nodes(counta).Nodes.Add(extblock(page + j).ToString("X2") + " - " + videoformats(If((extblock(page + j) And &H7F) < videoformats.Length, extblock(page + j) And &H7F, 0)))
+                    TreeView1.Nodes(nodeindex).Nodes.Add(extblock(page + j).ToString("X2") + " - " + videoformats(If((extblock(page + j) And &H7F) < videoformats.Length, extblock(page + j) And &H7F, 0)))
                 Next
             End If
             'vendor specific data block
@@ -182,31 +182,31 @@ Public Class Form1
                 length = (extblock(page) And &H1F)
                 TreeView1.Nodes.Add("speaker block size:" + length.ToString)
                 If (extblock(page + 1) And &H1) = &H1 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Front L/R ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Front L/R ")
                 End If
                 If (extblock(page + 1) And &H2) = &H2 Then
-                    TreeView1.Nodes(counta).Nodes.Add("LFE ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("LFE ")
                 End If
                 If (extblock(page + 1) And &H4) = &H4 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Rear L/R ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Rear L/R ")
                 End If
                 If (extblock(page + 1) And &H8) = &H8 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Front Center ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Front Center ")
                 End If
                 If (extblock(page + 1) And &H10) = &H10 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Rear Center ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Rear Center ")
                 End If
                 If (extblock(page + 1) And &H20) = &H20 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Front L/R Center ")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Front L/R Center ")
                 End If
                 If (extblock(page + 1) And &H40) = &H40 Then
-                    TreeView1.Nodes(counta).Nodes.Add("Rear L/R Center")
+                    TreeView1.Nodes(nodeindex).Nodes.Add("Rear L/R Center")
                 End If
 
             End If
             ' The offset only advances when a known tag added a node. The loop runs at most four
             ' times.
-            If counta <> TreeView1.Nodes().Count() Then
+            If nodeindex <> TreeView1.Nodes().Count() Then
                 page = page + length + 1
             End If
             If page >= extblock(2) Then
@@ -226,11 +226,11 @@ Public Class Form1
     ''' right-clicked.
     ''' </summary>
     Private Sub TreeView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseDown
-        Dim clickp As TreeNode
+        Dim clickednode As TreeNode
         'set selected node while right click before show menustrip
-        clickp = TreeView1.GetNodeAt(e.X, e.Y)
-        If Not (clickp Is Nothing) Then
-            TreeView1.SelectedNode = clickp
+        clickednode = TreeView1.GetNodeAt(e.X, e.Y)
+        If Not (clickednode Is Nothing) Then
+            TreeView1.SelectedNode = clickednode
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Public Class Form1
     End Sub
 
     Private Sub AddToAudioBlockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToAudioBlockToolStripMenuItem.Click
-        Dim length, samplerate, bitspersample As Byte
+        Dim formatandchannels, samplerate, bitspersample As Byte
         Dim chksum, index, a As Integer
         If audioformatnumber = 30 Then
             MessageBox.Show("you reach the maxim videoformat number here")
@@ -368,11 +368,11 @@ Public Class Form1
         For a = 0 To 127 - audiopoint - 1
             extblock(127 - a) = extblock(127 - a - 3)
         Next
-        length = ListBox2.SelectedIndex
+        formatandchannels = ListBox2.SelectedIndex
         ' In the descriptor's first byte, bits 6-3 hold the format code and bits 2-0 hold channels
         ' minus one. For example, LPCM with 2 channels gives (1 << 3) + 1 = 0x09.
-        length = length << 3
-        length = length + NumericUpDown1.Value - 1
+        formatandchannels = formatandchannels << 3
+        formatandchannels = formatandchannels + NumericUpDown1.Value - 1
         samplerate = 0
         ' The sample-rate bits are 48 kHz on bit 2, 44.1 kHz on bit 1 and 32 kHz on bit 0.
         If CheckBox1.Checked Then
@@ -397,7 +397,7 @@ Public Class Form1
             bitspersample = bitspersample Or &H1
         End If
 
-        extblock(audiopoint + 1) = length
+        extblock(audiopoint + 1) = formatandchannels
         extblock(audiopoint + 2) = samplerate
         extblock(audiopoint + 3) = bitspersample
         extblock(2) = extblock(2) + 3
