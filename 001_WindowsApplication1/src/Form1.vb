@@ -155,7 +155,7 @@ Public Class Form1
                 For i = 0 To length \ 3 - 1
                     ' Bits 6-3 hold the audio format code, and bits 2-0 hold channels minus one.
                     index = (extblock(page + (i * 3) + 1) And &H78) >> 3
-                    TreeView1.Nodes(nodeindex).Nodes.Add(index.ToString + " - " + audioformats(index) + " " + ((extblock(page + (i * 3) + 1) And &H7) + 1).ToString + " channels " + extblock(page + (i * 3) + 1 + 1).ToString + "sf" + extblock(page + (i * 3) + 2 + 1).ToString + "sbd")
+                    TreeView1.Nodes(nodeindex).Nodes.Add(index.ToString + " - " + audioformats(index) + " " + ((extblock(page + (i * 3) + 1) And &H7) + 1).ToString + " channels " + extblock(page + (i * 3) + 2).ToString + "sf" + extblock(page + (i * 3) + 3).ToString + "sbd")
                     TreeView1.Nodes(nodeindex).Nodes(TreeView1.Nodes(nodeindex).Nodes().Count() - 1).ContextMenuStrip = ContextMenuStrip1
                 Next
             End If
